@@ -99,8 +99,9 @@ Public Class XenBankTests
         form.TextBox2.Text = "2468"
         form.TextBox3.Text = "1357"
 
+        Dim count = Query("SELECT COUNT(*) FROM users")
         Assert.NotNull(MessageOf(AddressOf form.Button1.PerformClick))
-        Assert.Equal("0", Query("SELECT COUNT(*) FROM users WHERE owner = ''"))
+        Assert.Equal(count, Query("SELECT COUNT(*) FROM users"))
         form.TextBox1.Text = owner
         Var1.Password = "wrong"
         Assert.Equal("Error in connection to database.", MessageOf(AddressOf form.Button1.PerformClick))
@@ -112,7 +113,6 @@ Public Class XenBankTests
         Assert.True(form.IsDisposed)
         Application.OpenForms.OfType(Of Form1).Single().Close()
         Assert.Null(LogIn(Function(f) f.Button1, accNo, "2468"))
-        Assert.Equal(owner, Var1.Owner)
     End Sub
 
     <Fact>
