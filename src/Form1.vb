@@ -32,7 +32,6 @@ Public Class Form1
                             Var1.Status = reader.Item("status")
                             Dim form As Form2 = New Form2
                             form.Show()
-                            form = Nothing
                             Me.Close()
                             Exit Sub
                         End While
@@ -52,7 +51,6 @@ Public Class Form1
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Dim form As FormNewAcc = New FormNewAcc
         form.Show()
-        form = Nothing
         Me.Close()
     End Sub
 
@@ -76,7 +74,6 @@ Public Class Form1
                         While reader.Read()
                             Dim form As Form6 = New Form6
                             form.Show()
-                            form = Nothing
                             Me.Close()
                             Exit Sub
                         End While

@@ -28,7 +28,6 @@ Public Class FormNewAcc
 
         Dim form As Form1 = New Form1
         form.Show()
-        form = Nothing
         Me.Close()
     End Sub
 End Class
